@@ -220,7 +220,7 @@ Public Class zReceiptSetup
     End Sub
 
 
-    Private Sub TextBox7_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox7_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox7.LostFocus
         if IsNumeric (TextBox7.TEXT) Then
          holdalternatefontsize =  Convert.ToDecimal( TextBox7.Text)
              ' Keeps the size between 5 and 14. For example, 15 beeps and becomes 7, while 6.5 is

@@ -1,0 +1,11 @@
+Public Class StartTests
+    <Fact>
+    Public Sub StartShowsTitleStartsReceiverAndPolls()
+        OnUiThread(Sub()
+                       Dim main As MainCR = StartProgram()
+                       Assert.Equal("Ralvatra Express Plus Remote Bluetooth Printer", main.Text)
+                       Assert.True(main.Timer1.Enabled)
+                       Assert.True(WaitFor(Function() Shell("pgrep -f BlueToothRP.exe", AppWinStyle.Hide, True) = 0, 5), "BlueToothRP is not running")
+                   End Sub)
+    End Sub
+End Class
