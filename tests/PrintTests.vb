@@ -53,11 +53,9 @@ Public Class PrintTests
     Public Sub UnreadableQuantityDropsJobWithMessage()
         OnUiThread(Sub()
                        StartProgram()
-                       Dim boxes As New List(Of String)
-                       CloseBoxes("Ralvatra Express Error Message", boxes)
                        Dim since As Date = Date.Now
                        DropJob(ReceiptJob, "A100,Widget,three,1.00,T", "T,Totals,3.00,0,5")
-                       Assert.Single(boxes)
+                       Assert.Single(Boxes)
                        Assert.Null(PrintedSince(since, 5))
                    End Sub)
     End Sub

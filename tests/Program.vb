@@ -10,6 +10,8 @@ Friend Module Program
     Friend Const ReceiptJob As String = "c:\RalvatraRemotePrint\TrnsFiles\printa.txt"
     Friend Const ListJob As String = "c:\RalvatraRemotePrint\TrnsFiles\printb.txt"
     Friend ReadOnly PdfFolder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+    ''' <summary>The program's error boxes, closed as they opened.</summary>
+    Friend ReadOnly Boxes As New List(Of String)
 
     Friend Sub OnUiThread(ByVal test As Action)
         Dim failure As Exception = Nothing
@@ -22,7 +24,7 @@ Friend Module Program
                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                          f.Dispose()
                                      Next
-                                     Shell("pkill -f BlueToothRP.exe", AppWinStyle.Hide, True)
+                                     ExitCode("pkill", "-f BlueToothRP.exe")
                                  End Try
                              End Sub)
         ui.SetApartmentState(ApartmentState.STA)
@@ -31,13 +33,27 @@ Friend Module Program
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
-    ''' <summary>Shows MainCR as the program does, on a new settings database, and waits for the timer.</summary>
+    ''' <summary>
+    ''' Shows MainCR as the program does, on a new settings database, and waits for the timer. From
+    ''' then on each error box is closed and kept in Boxes.
+    ''' </summary>
     Friend Function StartProgram() As MainCR
         If POSPath IsNot Nothing Then File.Delete(POSPath)
         Array.Clear(sys, 0, sys.Length)
+        Boxes.Clear()
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "Ralvatra Express Error Message").ToList()
+                                        Boxes.Add(box.Text)
+                                        box.Close()
+                                    Next
+                                End Sub
+        closer.Start()
         Dim main As MainCR = IxbeRen.My.MyProject.Forms.MainCR
         main.Show()
-        Assert.True(WaitFor(Function() main.Timer1.Enabled, 10), "the poll timer did not start")
+        WaitFor(Function() main.Timer1.Enabled OrElse Boxes.Any(), 10)
+        Assert.Empty(Boxes)
+        Assert.True(main.Timer1.Enabled, "the poll timer did not start")
         Return main
     End Function
 
@@ -67,22 +83,16 @@ Friend Module Program
                 End Function, seconds)
         If pdf Is Nothing Then Return Nothing
         Thread.Sleep(500)
-        Dim text As New Process With {.StartInfo = New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
-        text.Start()
-        Return text.StandardOutput.ReadToEnd()
+        Using text As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return text.StandardOutput.ReadToEnd()
+        End Using
     End Function
 
-    ''' <summary>Closes each message box with the given caption as it opens, on the UI thread.</summary>
-    Friend Function CloseBoxes(ByVal caption As String, ByVal seen As List(Of String)) As System.Windows.Forms.Timer
-        Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler closer.Tick, Sub()
-                                    For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = caption).ToList()
-                                        seen.Add(box.Text)
-                                        box.Close()
-                                    Next
-                                End Sub
-        closer.Start()
-        Return closer
+    Friend Function ExitCode(ByVal command As String, ByVal args As String) As Integer
+        Using tool As Process = Process.Start(New ProcessStartInfo(command, args) With {.UseShellExecute = False})
+            tool.WaitForExit()
+            Return tool.ExitCode
+        End Using
     End Function
 
     ''' <summary>Runs act on the dialog that opens next, once it is shown, on the UI thread.</summary>

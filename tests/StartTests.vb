@@ -5,7 +5,7 @@ Public Class StartTests
                        Dim main As MainCR = StartProgram()
                        Assert.Equal("Ralvatra Express Plus Remote Bluetooth Printer", main.Text)
                        Assert.True(main.Timer1.Enabled)
-                       Assert.True(WaitFor(Function() Shell("pgrep -f BlueToothRP.exe", AppWinStyle.Hide, True) = 0, 5), "BlueToothRP is not running")
+                       Assert.True(WaitFor(Function() ExitCode("pgrep", "-f BlueToothRP.exe") = 0, 5), "BlueToothRP is not running")
                    End Sub)
     End Sub
 End Class
