@@ -270,6 +270,7 @@ Public Class MainCR
 
                 printerImage.ScaleMode = 3
                 printerImage.PaintPicture(img, twipsPrinLine, 0)
+                img.Dispose()
                 For i2X = 1 To sys(129)
                     printerImage.Print(" ")
                 Next i2X
@@ -550,7 +551,7 @@ Public Class MainCR
 
         checkNum = total Mod 11
         If checkNum = 10 Then
-            Return "0"
+            Return "-"
         Else
             Return checkNum.ToString()
         End If

@@ -199,7 +199,7 @@ Public Class SelectPrinter
             'or setting default printer
             'return false
             'set it back
-            ni.SetDefaultPrinter(strOldPrinter)
+            If ni IsNot Nothing Then ni.SetDefaultPrinter(strOldPrinter)
             Return False
         Finally
             'either way we return something so let us cleanup and exit

@@ -200,9 +200,7 @@ Public Class zReceiptSetup
         textboxlist(15) = TextBox28
 
         ' The list must be filled before this point. Checking a radio button raises its
-        ' CheckedChanged handler, which calls DisableCustomText through textboxlist. Checking
-        ' RadioButton11 also runs AssignCustomWords, which copies the boxes into pubRcptWords
-        ' before the default words are placed.
+        ' CheckedChanged handler, which calls DisableCustomText through textboxlist.
         If sys(111) = 0 Then
             RadioButton11.Checked = True
             PlaceDefaultWords()
@@ -270,9 +268,10 @@ Public Class zReceiptSetup
 
     Private Sub RadioButton11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton11.CheckedChanged
         If RadioButton11.Checked = True Then
-            ' Saves whatever the boxes hold into pubRcptWords before overwriting them with
-            ' defaults. Switching back to custom therefore shows the last custom words.
-            AssignCustomWords()
+            ' Once custom words have been shown, saves whatever the boxes hold into pubRcptWords
+            ' before overwriting them with defaults. Switching back to custom therefore shows the
+            ' last custom words.
+            If secondTime > 0 Then AssignCustomWords()
             PlaceDefaultWords()
             DisableCustomText(0)
             Label27.Text = "Default (English) Receipt Wording"

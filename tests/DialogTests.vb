@@ -29,6 +29,10 @@ Public Class DialogTests
     Public Sub SetupSavesWhatStartUpReadsBackAndReceiptsUse()
         OnUiThread(Sub()
                        Dim main As MainCR = StartProgram()
+                       WhenOpen(Of zReceiptSetup)(Sub(dlg) dlg.Button2.PerformClick())
+                       main.SetupPrinterToolStripMenuItem.PerformClick()
+                       Assert.Equal("TOTAL", pubRcptWords(3))
+
                        sys(128) = 9
                        WhenOpen(Of zReceiptSetup)(Sub(dlg)
                                                       dlg.RadioButton13.Checked = True

@@ -44,7 +44,7 @@ Public Class PrintTests
             Assert.Equal("1", main.Code11CheckDigit("125"))
             Assert.Equal("9", main.Code11CheckDigit("1234567890123"))
             Assert.Equal("1", main.Code11CheckDigit("12-4"))
-            Assert.Equal("0", main.Code11CheckDigit("-"))
+            Assert.Equal("-", main.Code11CheckDigit("100000001"))
             Assert.Equal("NotNum", main.Code11CheckDigit("12A4"))
         End Using
     End Sub

@@ -1,6 +1,6 @@
 ' Stand-in for the VB6 Printer object of the Visual Basic PowerPacks, which are not to be had here.
 ' It keeps only what MainCR.PrintBT calls: Print lays out one line at the current position, each
-' TAB(n) moving to column n in character widths of the current font; PaintPicture places an image;
+' TAB(n) moving to column n in character widths of the current font; PaintPicture places a copy of an image;
 ' EndDoc prints what was laid out on the default printer through a PrintDocument.
 Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
     Public Class Printer
@@ -47,7 +47,7 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
 
         Public Sub PaintPicture(ByVal picture As Image, ByVal x As Single, ByVal y As Single)
             Dim perUnit As Single = If(ScaleMode = 3, 100.0F / 96, 100.0F / 1440)
-            pieces.Add(New Piece With {.Picture = picture, .X = x * perUnit, .Y = y * perUnit,
+            pieces.Add(New Piece With {.Picture = New Bitmap(picture), .X = x * perUnit, .Y = y * perUnit,
                                        .Width = picture.Width * 100.0F / 96, .Height = picture.Height * 100.0F / 96})
         End Sub
 
