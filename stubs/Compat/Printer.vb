@@ -79,6 +79,9 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
                     End Sub
                 doc.Print()
             End Using
+            For Each p As Piece In pieces
+                If p.Picture IsNot Nothing Then p.Picture.Dispose()
+            Next
             pieces.Clear()
             currentX = 0
             currentY = 0
