@@ -88,19 +88,17 @@ Public Class MainCR
     ''' </summary>
     Public Sub PrintBT(ByVal rcptOrList As Byte) '0=Rcpt;1=List
         Dim printerImage As PowerPacks.Printing.Compatibility.VB6.Printer
-        Dim temp As String, i As Integer, printer As Integer, price As Decimal, desc As String, Prod As String, x As Short, fontsizer As Integer
+        Dim codeText As String, i As Integer, fileNum As Integer, price As Decimal, desc As String, nameText As String, boldShift As Short, fontsizer As Integer
         Dim boldSave As Integer
         Dim imageName As String
         Dim receiptFilePath As String
-        Dim rowStart As Integer = 0
         Dim blankLine As String = " "
         Dim ReceiptLineCount As Integer
         Dim TotalQuantity As Decimal
-        Dim rowNumLocal As Integer
-        Dim Midstart As Integer
+        Dim lineWidth As Integer
         Dim tabCol, tabCol2 As Integer
         Dim strLen As Short
-        Dim work As String, listStr As String, lineText As String, lineLen As Integer, qtyLabel As String, tt As String
+        Dim work As String, listStr As String, lineText As String, qtyLabel As String, itemName As String
 
         Dim qtyFormat As String
         Dim cashFormat As String
@@ -109,19 +107,17 @@ Public Class MainCR
         Dim item As String
         Dim arrPrint() As String, descArr() As Object, qtyArr() As Decimal, priceArr() As Decimal, nameArr() As String
 
-        Dim qDTxt As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(9)
-        Dim qDTlist As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(9)
-        Dim tTtlqD As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(9)
-        Dim mTTLqD As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(9)
-        Dim tTXT As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(10)
-        Dim qStringsLoc2 As String
+        Dim qtyField As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(9)
+        Dim priceField As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(9)
+        Dim amountField As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(9)
+        Dim totalField As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(10)
         Dim tot, gst As Decimal
-        Dim spaceXtra As Integer
+        Dim itemLayout As Integer
 
         ' Horizontal offset for the logo, four times sys(130).
-        Dim twipsPrinLine As Integer = 4 * sys(130)
-        printer = FreeFile()
-        Dim p, fsize As String
+        Dim logoLeft As Integer = 4 * sys(130)
+        fileNum = FreeFile()
+        Dim qtyText, priceText As String
 
         Dim i2X As Integer
 
@@ -135,21 +131,21 @@ Public Class MainCR
         Try
             ' This pass only counts lines into i; the arrays are then sized i + 2, so the highest
             ' index the second pass can fill always fits.
-            FileOpen(printer, receiptFilePath, OpenMode.Input)
+            FileOpen(fileNum, receiptFilePath, OpenMode.Input)
             work = ""
             i = 0
-            Do While Not EOF(printer)
-                work = LineInput(printer)
+            Do While Not EOF(fileNum)
+                work = LineInput(fileNum)
 
                 work = Trim(work)
                 i = i + 1
             Loop
         Catch ex As Exception
             MessageBox.Show(ex.Message & " (In sub printBT)", "Ralvatra Express Error Message")
-            FileClose(printer)
+            FileClose(fileNum)
             Exit Sub
         Finally
-            FileClose(printer)
+            FileClose(fileNum)
         End Try
 
         ReDim arrPrint(i + 2), descArr(i + 2), qtyArr(i + 2), priceArr(i + 2), nameArr(i + 2)
@@ -160,26 +156,26 @@ Public Class MainCR
             ' ReceiptLineCount becomes the next free index, so kept records occupy 1 to
             ' ReceiptLineCount - 1 and index 0 stays empty.
             ReceiptLineCount = 1
-            FileOpen(printer, receiptFilePath, OpenMode.Input)
-            Do While Not EOF(printer)
-                Input(printer, temp)
-                Input(printer, desc)
-                Input(printer, p)
-                Input(printer, fsize)
-                Input(printer, Prod)
+            FileOpen(fileNum, receiptFilePath, OpenMode.Input)
+            Do While Not EOF(fileNum)
+                Input(fileNum, codeText)
+                Input(fileNum, desc)
+                Input(fileNum, qtyText)
+                Input(fileNum, priceText)
+                Input(fileNum, nameText)
 
-                If (UCase(temp) = "RALVATRA" Or desc = "-N/A-") Then
+                If (UCase(codeText) = "RALVATRA" Or desc = "-N/A-") Then
                     ' Each dropped record lowers i, so when every line holds one record, i ends as
                     ' the count of kept records and index i is the last one.
                     i = i - 1
                 Else
-                    arrPrint(ReceiptLineCount) = temp
+                    arrPrint(ReceiptLineCount) = codeText
                     descArr(ReceiptLineCount) = desc
                     ' Quantity and price are parsed under the current culture; a field that fails
                     ' to parse goes to the Catch below and the job is abandoned.
-                    qtyArr(ReceiptLineCount) = Decimal.Parse(p)
-                    priceArr(ReceiptLineCount) = Decimal.Parse(fsize)
-                    nameArr(ReceiptLineCount) = Trim(Prod)
+                    qtyArr(ReceiptLineCount) = Decimal.Parse(qtyText)
+                    priceArr(ReceiptLineCount) = Decimal.Parse(priceText)
+                    nameArr(ReceiptLineCount) = Trim(nameText)
                     ReceiptLineCount = ReceiptLineCount + 1
                 End If
             Loop
@@ -194,11 +190,11 @@ Public Class MainCR
 
         Catch ex As Exception
             MessageBox.Show(ex.Message & " (In sub printBT)", "Ralvatra Express Error Message")
-            FileClose(printer)
-            FileClose(printer)
+            FileClose(fileNum)
+            FileClose(fileNum)
             Exit Sub
         Finally
-            FileClose(printer)
+            FileClose(fileNum)
         End Try
 
         ' The receipt printer is made the system default before the Printer object below is
@@ -210,27 +206,27 @@ Public Class MainCR
         printerImage.FontName = "Courier New"
 
 
-        ' x becomes 1 whenever sys(116) is not 1, which sets bold and moves every right-hand
-        ' column below one place right; spaceXtra is 6 only when sys(116) is 3 and selects the
-        ' narrow item layout.
-        x = 0
+        ' boldShift becomes 1 whenever sys(116) is not 1, which sets bold and moves every
+        ' right-hand column below one place right; itemLayout is 6 only when sys(116) is 3 and
+        ' selects the narrow item layout.
+        boldShift = 0
         printerImage.FontSize = pubAlternateFontSize
         If sys(116) = 1 Then
             printerImage.FontBold = False
         Else
-            x = 1
+            boldShift = 1
             printerImage.FontBold = True
         End If
         If sys(116) = 3 Then
-            spaceXtra = 6
+            itemLayout = 6
         Else
-            spaceXtra = 0
+            itemLayout = 0
         End If
 
         qtyFix = QuantityFix()
 
         i2X = 0
-        tt = ""
+        itemName = ""
         blankLine = " "
 
         ' With sys(5) = 0 the currency symbol is part of the format, and "Rs" or "RS" is replaced
@@ -260,35 +256,33 @@ Public Class MainCR
         End If
         If rcptOrList <> 1 Then
 
-            rowNumLocal = 0
-
-            ' The logo is drawn with ScaleMode 3 at twipsPrinLine from the left edge, followed by
+            ' The logo is drawn with ScaleMode 3 at logoLeft from the left edge, followed by
             ' sys(129) blank lines.
             If bitCheck(128, 1) Then
                 imageName = LocalPath & "\poslogo.bmp"
                 Dim img As New Bitmap(imageName)
 
                 printerImage.ScaleMode = 3
-                printerImage.PaintPicture(img, twipsPrinLine, 0)
+                printerImage.PaintPicture(img, logoLeft, 0)
                 img.Dispose()
                 For i2X = 1 To sys(129)
                     printerImage.Print(" ")
                 Next i2X
             End If
 
-            ' Midstart is the width passed to Midway when placing each non-empty header line from
+            ' lineWidth is the width passed to Midway when placing each non-empty header line from
             ' wpinvoice 0 to 3.
             If sys(116) = 1 Then
-                Midstart = 42
+                lineWidth = 42
             ElseIf sys(116) = 3 Then
-                Midstart = 30
+                lineWidth = 30
             Else
-                Midstart = 40
+                lineWidth = 40
             End If
 
 
             For i2X = 0 To 3
-                If wpinvoice(i2X) <> "" Then printerImage.Print(TAB(Midway(wpinvoice(i2X), Midstart)), wpinvoice(i2X))
+                If wpinvoice(i2X) <> "" Then printerImage.Print(TAB(Midway(wpinvoice(i2X), lineWidth)), wpinvoice(i2X))
             Next i2X
 
             printerImage.Print(blankLine)
@@ -309,7 +303,7 @@ Public Class MainCR
             ' Items run from 1 to i - 1, which leaves out the trailer at index i.
             For i2X = 1 To i - 1
 
-                tt = Trim(nameArr(i2X))
+                itemName = Trim(nameArr(i2X))
 
                 ' A quantity whose text has no "." prints as a whole number; otherwise QuantityFix
                 ' supplies the format.
@@ -322,49 +316,47 @@ Public Class MainCR
                 ' RSet into a FixedLengthString right-aligns each figure in a fixed-width field;
                 ' for example, 12.5 under cashFormat2 without a symbol becomes "    12.50" in nine
                 ' characters.
-                qDTxt.Value = RSet(VB6.Format(qtyArr(i2X), qtyFormat), Len(qDTxt.Value))
+                qtyField.Value = RSet(VB6.Format(qtyArr(i2X), qtyFormat), Len(qtyField.Value))
 
-                qDTlist.Value = RSet(VB6.Format(priceArr(i2X), cashFormat2), Len(qDTlist.Value))
+                priceField.Value = RSet(VB6.Format(priceArr(i2X), cashFormat2), Len(priceField.Value))
 
                 ' The line amount is price times quantity, rounded to pubdecimals places away from
                 ' zero; for example, 3 × 1.335 = 4.005 becomes 4.01 with two decimals.
                 price = priceArr(i2X) * qtyArr(i2X)
                 price = Math.Round(price, pubdecimals, MidpointRounding.AwayFromZero)
 
-                tTtlqD.Value = RSet(VB6.Format(price, cashFormat2), Len(tTtlqD.Value))
+                amountField.Value = RSet(VB6.Format(price, cashFormat2), Len(amountField.Value))
 
-                Select Case spaceXtra
+                Select Case itemLayout
 
                     ' Layout 0 prints the description on its own line, then " qty  @  price name"
-                    ' from column 1 with the amount at column 32 + x.
+                    ' from column 1 with the amount at column 32 + boldShift.
                     Case 0
-                        qStringsLoc2 = descArr(i2X)
-                        printerImage.Print(qStringsLoc2)
+                        printerImage.Print(descArr(i2X))
 
-                        lineText = " " & qtyArr(i2X) & "  @  " & VB6.Format(priceArr(i2X), cashFormat2) & " " & tt
-                        printerImage.Print(TAB(1), lineText, TAB(32 + x), tTtlqD.Value)
+                        lineText = " " & qtyArr(i2X) & "  @  " & VB6.Format(priceArr(i2X), cashFormat2) & " " & itemName
+                        printerImage.Print(TAB(1), lineText, TAB(32 + boldShift), amountField.Value)
 
                     Case 2
                         printerImage.Print(descArr(i2X) & " " & Strings.Left(arrPrint(i2X), 13))
 
-                        printerImage.Print(TAB(1), qDTxt.Value, TAB(11), "", TAB(14), "@", TAB(15), qDTlist.Value, TAB(26), tt, TAB(32 + x), tTtlqD.Value)
+                        printerImage.Print(TAB(1), qtyField.Value, TAB(11), "", TAB(14), "@", TAB(15), priceField.Value, TAB(26), itemName, TAB(32 + boldShift), amountField.Value)
 
                     Case 3
-                        printerImage.Print(TAB(1), descArr(i2X), TAB(28), tt, TAB(32 + x), tTtlqD.Value)
+                        printerImage.Print(TAB(1), descArr(i2X), TAB(28), itemName, TAB(32 + boldShift), amountField.Value)
 
                     Case 4
-                        printerImage.Print(TAB(1), arrPrint(i2X), TAB(28), tt, TAB(32 + x), tTtlqD.Value)
+                        printerImage.Print(TAB(1), arrPrint(i2X), TAB(28), itemName, TAB(32 + boldShift), amountField.Value)
 
                     Case 5
-                        printerImage.Print(TAB(28), tt, TAB(32 + x), tTtlqD.Value)
+                        printerImage.Print(TAB(28), itemName, TAB(32 + boldShift), amountField.Value)
 
                     ' Layout 6 uses the same pattern with single spaces and puts the amount at
                     ' column 19.
                     Case 6
                         printerImage.Print(descArr(i2X))
-                        lineText = " " & qtyArr(i2X) & " @ " & VB6.Format(priceArr(i2X), cashFormat2) & " " & tt
-                        lineLen = Len(lineText)
-                        printerImage.Print(TAB(1), lineText, TAB(19), tTtlqD.Value)
+                        lineText = " " & qtyArr(i2X) & " @ " & VB6.Format(priceArr(i2X), cashFormat2) & " " & itemName
+                        printerImage.Print(TAB(1), lineText, TAB(19), amountField.Value)
 
                 End Select
 
@@ -385,9 +377,9 @@ Public Class MainCR
 
             ' The subtotal and tax lines appear only when the trailer's tax is non-zero.
             If Not gst = 0 Then
-                tTXT.Value = RSet(VB6.Format(tot, cashFormat), Len(tTXT.Value))
+                totalField.Value = RSet(VB6.Format(tot, cashFormat), Len(totalField.Value))
                 strLen = Len(pubRcptWords(2))
-                printerImage.Print(TAB(tabCol - strLen), pubRcptWords(2), TAB(tabCol + x), tTXT.Value)
+                printerImage.Print(TAB(tabCol - strLen), pubRcptWords(2), TAB(tabCol + boldShift), totalField.Value)
             End If
 
             If Not gst = 0 Then
@@ -395,21 +387,21 @@ Public Class MainCR
                 ' name ends just before column tabCol.
                 pubTax1Long = VB6.Format(pubTax1Long, ">")
                 strLen = tabCol - pubTax1Long.Length
-                tTXT.Value = RSet(VB6.Format(gst, cashFormat), Len(tTXT.Value))
-                printerImage.Print(TAB(strLen - 1), "*" & pubTax1Long & Strings.Space(x) & tTXT.Value)
+                totalField.Value = RSet(VB6.Format(gst, cashFormat), Len(totalField.Value))
+                printerImage.Print(TAB(strLen - 1), "*" & pubTax1Long & Strings.Space(boldShift) & totalField.Value)
             End If
 
-            ' The grand total is tot + gst and prints twice, under pubRcptWords(3) at tabCol + x
-            ' and under pubRcptWords(5) at tabCol2 + x.
+            ' The grand total is tot + gst and prints twice, under pubRcptWords(3) at
+            ' tabCol + boldShift and under pubRcptWords(5) at tabCol2 + boldShift.
             price = tot + gst
-            tTXT.Value = RSet(VB6.Format(price, cashFormat), Len(tTXT.Value))
+            totalField.Value = RSet(VB6.Format(price, cashFormat), Len(totalField.Value))
 
             strLen = Len(pubRcptWords(3))
-            printerImage.Print(TAB(tabCol - strLen), pubRcptWords(3), TAB(tabCol + x), tTXT.Value)
+            printerImage.Print(TAB(tabCol - strLen), pubRcptWords(3), TAB(tabCol + boldShift), totalField.Value)
 
-            tTtlqD.Value = RSet(VB6.Format(price, cashFormat), Len(tTtlqD.Value))
+            amountField.Value = RSet(VB6.Format(price, cashFormat), Len(amountField.Value))
             strLen = Len(pubRcptWords(5))
-            printerImage.Print(TAB(tabCol - strLen), pubRcptWords(5), TAB(tabCol2 + x), tTtlqD.Value)
+            printerImage.Print(TAB(tabCol - strLen), pubRcptWords(5), TAB(tabCol2 + boldShift), amountField.Value)
 
             printerImage.Print(blankLine)
             ' Trailing feed is sys(105) - 1 blank lines then a "."; for example, 3 gives two
@@ -437,13 +429,13 @@ Public Class MainCR
         End If
 
         If sys(116) = 3 Then
-            Midstart = 30
+            lineWidth = 30
         Else
-            Midstart = 40
+            lineWidth = 40
         End If
 
         If wpinvoice(0) <> "" Then
-            printerImage.Print(TAB(Midway(wpinvoice(0), Midstart)), wpinvoice(0))
+            printerImage.Print(TAB(Midway(wpinvoice(0), lineWidth)), wpinvoice(0))
             printerImage.Print(blankLine)
         End If
 
