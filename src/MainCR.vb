@@ -570,9 +570,9 @@ Public Class MainCR
     Public Sub StartUp()
         Try
             pubCulturalInfo = CultureInfo.CurrentCulture.ToString()
-            pubDecimalDivider = NumberFormatInfo.CurrentInfo.CurrencyDecimalSeparator.ToString()
-            pubNonCurrencyDecimalDivider = NumberFormatInfo.CurrentInfo.NumberDecimalSeparator.ToString()
-            pubCurrency = NumberFormatInfo.CurrentInfo.CurrencySymbol.ToString()
+            pubDecimalDivider = NumberFormatInfo.CurrentInfo.CurrencyDecimalSeparator
+            pubNonCurrencyDecimalDivider = NumberFormatInfo.CurrentInfo.NumberDecimalSeparator
+            pubCurrency = NumberFormatInfo.CurrentInfo.CurrencySymbol
             If CultureInfo.CurrentCulture.ToString() = "en-ZA" Then pubDecimalDivider = "."
             If Strings.Right(pubCurrency, 1) = "." Then pubCurrency = Strings.Left(pubCurrency, Len(pubCurrency) - 1)
             GetAllSYSVariables(0)
