@@ -41,13 +41,10 @@ Public Class SelectPrinter
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim setDefPrint As New PrintDialog
-        Dim printDoc As New PrintDocument
 
         Try
 
             Cursor.Current = Cursors.WaitCursor
-
-            Dim oldPrinter As String = setDefPrint.PrinterSettings.PrinterName
 
             setDefPrint.PrinterSettings.PrinterName = Me.ListBox1.SelectedItem
             Application.DoEvents()
@@ -104,9 +101,9 @@ Public Class SelectPrinter
 
         Try
 
-            Dim sPrinters As String
-            For Each sPrinters In System.Drawing.Printing.PrinterSettings.InstalledPrinters
-                ListBox1.Items.Add(sPrinters)
+            Dim printerName As String
+            For Each printerName In System.Drawing.Printing.PrinterSettings.InstalledPrinters
+                ListBox1.Items.Add(printerName)
             Next
 
             ' When the role has no stored printer, a new PrintDocument supplies the current

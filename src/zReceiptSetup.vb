@@ -9,7 +9,6 @@ Public Class zReceiptSetup
     ''' that RadioButton12_CheckedChanged uses to park sys(111) while it forces custom mode.
     ''' </summary>
     Private holdsys(5) As Byte
-    Private holdInvoice(5) As Byte
     ''' <summary>
     ''' Holds the sixteen wording boxes in pubRcptWords order, so index i of this list matches
     ''' pubRcptWords(i) in CustomText and AssignCustomWords. DisableCustomText walks it by index.
