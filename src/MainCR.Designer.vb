@@ -25,8 +25,8 @@ Partial Class MainCR
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainCR))
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SelectPrinterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SelectPrinterToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SetupPrinterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -36,26 +36,26 @@ Partial Class MainCR
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectPrinterToolStripMenuItem, Me.SetupPrinterToolStripMenuItem, Me.AboutToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.SetupPrinterToolStripMenuItem, Me.AboutToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(569, 24)
         Me.MenuStrip1.TabIndex = 0
         Me.MenuStrip1.Text = "MenuStrip1"
         '
+        'FileToolStripMenuItem
+        '
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectPrinterToolStripMenuItem, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
+        Me.FileToolStripMenuItem.Text = "File"
+        '
         'SelectPrinterToolStripMenuItem
         '
-        Me.SelectPrinterToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectPrinterToolStripMenuItem1, Me.ExitToolStripMenuItem})
+        Me.SelectPrinterToolStripMenuItem.Image = My.Resources.Resources.Print
         Me.SelectPrinterToolStripMenuItem.Name = "SelectPrinterToolStripMenuItem"
-        Me.SelectPrinterToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
-        Me.SelectPrinterToolStripMenuItem.Text = "File"
-        '
-        'SelectPrinterToolStripMenuItem1
-        '
-        Me.SelectPrinterToolStripMenuItem1.Image = My.Resources.Resources.Print
-        Me.SelectPrinterToolStripMenuItem1.Name = "SelectPrinterToolStripMenuItem1"
-        Me.SelectPrinterToolStripMenuItem1.Size = New System.Drawing.Size(152, 22)
-        Me.SelectPrinterToolStripMenuItem1.Text = "Select Printer"
+        Me.SelectPrinterToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.SelectPrinterToolStripMenuItem.Text = "Select Printer"
         '
         'ExitToolStripMenuItem
         '
@@ -98,8 +98,8 @@ Partial Class MainCR
 
     End Sub
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SelectPrinterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SelectPrinterToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetupPrinterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Timer1 As System.Windows.Forms.Timer

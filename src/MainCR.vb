@@ -552,7 +552,7 @@ Public Class MainCR
     ''' Disposing after ShowDialog makes My.Forms create a fresh instance the next time the dialog
     ''' opens.
     ''' </summary>
-    Private Sub SelectPrinterToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectPrinterToolStripMenuItem1.Click
+    Private Sub SelectPrinterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectPrinterToolStripMenuItem.Click
         My.Forms.SelectPrinter.ShowDialog()
         My.Forms.SelectPrinter.Dispose()
     End Sub

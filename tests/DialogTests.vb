@@ -11,7 +11,7 @@ Public Class DialogTests
                                                       dlg.ListBox1.SelectedItem = other
                                                       dlg.Button1.PerformClick()
                                                   End Sub)
-                       main.SelectPrinterToolStripMenuItem1.PerformClick()
+                       main.SelectPrinterToolStripMenuItem.PerformClick()
                        Assert.Equal(other, pubReceiptPrinter)
                        Assert.Equal(other, New PrintDocument().PrinterSettings.PrinterName)
 
@@ -19,7 +19,7 @@ Public Class DialogTests
                                                       dlg.ListBox1.SelectedItem = before
                                                       PressKey(dlg, Keys.Escape)
                                                   End Sub)
-                       main.SelectPrinterToolStripMenuItem1.PerformClick()
+                       main.SelectPrinterToolStripMenuItem.PerformClick()
                        Assert.Equal(other, pubReceiptPrinter)
                        Assert.Equal(other, New PrintDocument().PrinterSettings.PrinterName)
                    End Sub)
